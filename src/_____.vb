@@ -155,7 +155,7 @@ Public Class 得点計算君
 
     Private Sub ListBox4_MouseEnter(sender As Object, e As EventArgs) Handles ListBox4.MouseEnter
 
-        Dim fileName As String = "picture\5pon.png"
+        Dim fileName As String = "picture/5pon.png"
         Dim img As Image = Image.FromFile(fileName)
         PictureBox1.Visible = True
         PictureBox1.Image = img
@@ -183,7 +183,7 @@ Public Class 得点計算君
     End Sub
 
     Private Sub ListBox5_MouseEnter(sender As Object, e As EventArgs) Handles ListBox5.MouseEnter
-        Dim fileName As String = "picture\ankoh.gif"
+        Dim fileName As String = "picture/ankoh.gif"
         Dim img As Image = Image.FromFile(fileName)
         PictureBox1.Visible = True
         PictureBox1.Image = img
@@ -207,7 +207,7 @@ Public Class 得点計算君
 
     Private Sub ListBox6_MouseEnter(sender As Object, e As EventArgs) Handles ListBox6.MouseEnter
 
-        Dim fileName As String = "picture\Minkan5.png"
+        Dim fileName As String = "picture/Minkan5.png"
         Dim img As Image = Image.FromFile(fileName)
         PictureBox1.Visible = True
         PictureBox1.Image = img
@@ -232,7 +232,7 @@ Public Class 得点計算君
 
     Private Sub ListBox7_MouseEnter(sender As Object, e As EventArgs) Handles ListBox7.MouseEnter
 
-        Dim fileName As String = "picture\Ankan.gif"
+        Dim fileName As String = "picture/Ankan.gif"
         Dim img As Image = Image.FromFile(fileName)
         PictureBox1.Visible = True
         PictureBox1.Image = img
@@ -258,9 +258,9 @@ Public Class 得点計算君
 
     Private Sub ListBox8_MouseEnter(sender As Object, e As EventArgs) Handles ListBox8.MouseEnter
 
-        Dim fileName As String = "picture\9pon.png"
+        Dim fileName As String = "picture/9pon.png"
         Dim img As Image = Image.FromFile(fileName)
-        Dim fileName2 As String = "picture\Tyunpon.png"
+        Dim fileName2 As String = "picture/Tyunpon.png"
         Dim img2 As Image = Image.FromFile(fileName2)
         PictureBox1.Visible = True
         PictureBox2.Visible = True
@@ -292,9 +292,9 @@ Public Class 得点計算君
 
     Private Sub ListBox9_MouseEnter(sender As Object, e As EventArgs) Handles ListBox9.MouseEnter
 
-        Dim fileName As String = "picture\Ankoh9s.gif"
+        Dim fileName As String = "picture/Ankoh9s.gif"
         Dim img As Image = Image.FromFile(fileName)
-        Dim fileName2 As String = "picture\Ankohtyun.gif"
+        Dim fileName2 As String = "picture/Ankohtyun.gif"
         Dim img2 As Image = Image.FromFile(fileName2)
         PictureBox1.Visible = True
         PictureBox2.Visible = True
@@ -325,9 +325,9 @@ Public Class 得点計算君
 
     Private Sub ListBox10_MouseEnter(sender As Object, e As EventArgs) Handles ListBox10.MouseEnter
 
-        Dim fileName As String = "picture\Minkan9s.png"
+        Dim fileName As String = "picture/Minkan9s.png"
         Dim img As Image = Image.FromFile(fileName)
-        Dim fileName2 As String = "picture\Minkantyun.png"
+        Dim fileName2 As String = "picture/Minkantyun.png"
         Dim img2 As Image = Image.FromFile(fileName2)
         PictureBox1.Visible = True
         PictureBox1.Image = img
@@ -357,8 +357,8 @@ Public Class 得点計算君
 
     Private Sub ListBox11_MouseEnter(sender As Object, e As EventArgs) Handles ListBox11.MouseEnter
 
-        Dim fileName As String = "picture\Ankan9s.gif"
-        Dim fileName2 As String = "picture\Ankantyun.gif"
+        Dim fileName As String = "picture/Ankan9s.gif"
+        Dim fileName2 As String = "picture/Ankantyun.gif"
         Dim img As Image = Image.FromFile(fileName)
         Dim img2 As Image = Image.FromFile(fileName2)
         PictureBox1.Visible = True
@@ -388,8 +388,8 @@ Public Class 得点計算君
     Private Sub ListBox12_MouseEnter(sender As Object, e As EventArgs) Handles ListBox12.MouseEnter
 
 
-        Dim fileName As String = "picture\Shuntsuw.gif"
-        Dim fileName2 As String = "picture\Shuntsus.gif"
+        Dim fileName As String = "picture/Shuntsuw.gif"
+        Dim fileName2 As String = "picture/Shuntsus.gif"
         Dim img As Image = Image.FromFile(fileName)
         Dim img2 As Image = Image.FromFile(fileName2)
         PictureBox1.Visible = True
@@ -431,10 +431,10 @@ Public Class 得点計算君
 
     Private Sub ListBox13_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBox13.MouseMove
 
-        Dim fileName As String = "picture\Hatsu.gif"
-        Dim fileName2 As String = "picture\Ton.gif"
-        Dim fileName3 As String = "picture\Nan.gif"
-        Dim fileName4 As String = "picture\8p.gif"
+        Dim fileName As String = "picture/Hatsu.gif"
+        Dim fileName2 As String = "picture/Ton.gif"
+        Dim fileName3 As String = "picture/Nan.gif"
+        Dim fileName4 As String = "picture/8p.gif"
         Dim img As Image = Image.FromFile(fileName)
         Dim img2 As Image = Image.FromFile(fileName2)
         Dim img3 As Image = Image.FromFile(fileName3)
@@ -499,11 +499,11 @@ Public Class 得点計算君
 
     Private Sub ListBox15_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBox15.MouseMove
 
-        Dim fileName As String = "picture\Penchan.gif"
-        Dim fileName2 As String = "picture\Kanchan.gif"
-        Dim fileName3 As String = "picture\Tanki.gif"
-        Dim fileName4 As String = "picture\Ryanmen.gif"
-        Dim fileName5 As String = "picture\Shanbon.gif"
+        Dim fileName As String = "picture/Penchan.gif"
+        Dim fileName2 As String = "picture/Kanchan.gif"
+        Dim fileName3 As String = "picture/Tanki.gif"
+        Dim fileName4 As String = "picture/Ryanmen.gif"
+        Dim fileName5 As String = "picture/Shanbon.gif"
 
         Dim img As Image = Image.FromFile(fileName)
         Dim img2 As Image = Image.FromFile(fileName2)
@@ -662,7 +662,7 @@ Public Class 得点計算君
 
         ' The path is relative to the working directory. The table is read as Shift-JIS because
         ' its key columns hold the Japanese characters taken from ListBox1 and ListBox3.
-        Dim sr2 As New StreamReader("picture\点数早見表.csv", Encoding.GetEncoding("Shift-JIS"))
+        Dim sr2 As New StreamReader("picture/点数早見表.csv", Encoding.GetEncoding("Shift-JIS"))
         Dim fileds() As String
         Dim line As String
 
