@@ -681,6 +681,7 @@ Public Class 得点計算君
             End If
             line = sr2.ReadLine()
         End While
+        sr2.Close()
 
     End Sub
 
@@ -740,6 +741,13 @@ Public Class 得点計算君
             ListBox3.Items.Add("ツモ +2符")
             ListBox3.Items.Add("ロン（鳴いている） +0符")
             ListBox3.SelectedIndex = 0
+            ' 平和 and 七対子 get their own win-method list back and STEP4/5 disabled again; the han
+            ' chosen stays.
+            If ListBox2.SelectedIndex <> 2 Then
+                Dim han As Integer = ListBox14.SelectedIndex
+                ListBox2_SelectedIndexChanged(ListBox2, EventArgs.Empty)
+                ListBox14.SelectedIndex = han
+            End If
 
         End If
         expression()
@@ -762,7 +770,7 @@ Public Class 得点計算君
 
         'チェックボックスのチェックを外す
         CheckBox1.Checked = False
-        ' Leaving manual mode refills ListBox3 with three items before index 2 is selected below.
+        ' Leaving manual mode refills ListBox3 to suit the hand type before index 2 is selected below.
         ' In manual mode it holds only two.
         CheckBox2.Checked = False
 

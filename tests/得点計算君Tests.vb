@@ -89,6 +89,14 @@ Public Class 得点計算君Tests
             L(f, "ListBox14").SelectedIndex = 1
             Assert.Equal("20符2役", T(f, "TextBox3"))
             Assert.Equal("400-700", T(f, "TextBox4"))
+            Dim manual = DirectCast(f.Controls.Find("CheckBox2", True)(0), CheckBox)
+            manual.Checked = True
+            manual.Checked = False
+            Assert.Equal("ロン 30符", L(f, "ListBox3").SelectedItem)
+            Assert.False(L(f, "ListBox5").Enabled)
+            Assert.Equal("30符2役", T(f, "TextBox3"))
+            L(f, "ListBox3").SelectedIndex = 0
+            Assert.Equal("20符2役", T(f, "TextBox3"))
         End Using
     End Sub
 
