@@ -36,7 +36,7 @@ Public Class 得点計算君Tests
     End Function
 
     <Fact>
-    Public Sub J1_StartShowsDefaults()
+    Public Sub StartShowsDefaults()
         Using f = Open()
             Assert.Equal("麻雀簡単得点計算", f.Text)
             Assert.Equal("20", T(f, "TextBox1"))
@@ -47,7 +47,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J2_RegularHandRoundsFuUp()
+    Public Sub RegularHandRoundsFuUp()
         Using f = Open()
             L(f, "ListBox3").SelectedIndex = 0
             L(f, "ListBox5").SelectedIndex = 1
@@ -63,7 +63,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J2_DealerTsumoPaysAll()
+    Public Sub DealerTsumoPaysAll()
         Using f = Open()
             L(f, "ListBox1").SelectedIndex = 0
             L(f, "ListBox3").SelectedIndex = 1
@@ -78,7 +78,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J3_PinfuHasFixedFu()
+    Public Sub PinfuHasFixedFu()
         Using f = Open()
             L(f, "ListBox2").SelectedIndex = 0
             Assert.False(L(f, "ListBox15").Enabled)
@@ -101,7 +101,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J4_ChiitoitsuSetsHanAndWait()
+    Public Sub ChiitoitsuSetsHanAndWait()
         Using f = Open()
             L(f, "ListBox2").SelectedIndex = 1
             Assert.Equal(1, L(f, "ListBox14").SelectedIndex)
@@ -118,7 +118,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J5_FifthMeldIsRefused()
+    Public Sub FifthMeldIsRefused()
         Using f = Open(), closer As New Timer With {.Interval = 50}
             Dim box As Form = Nothing
             AddHandler closer.Tick,
@@ -138,7 +138,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J6_FiveHanAndUpShowOnlyHan()
+    Public Sub FiveHanAndUpShowOnlyHan()
         Using f = Open()
             L(f, "ListBox14").SelectedIndex = 4
             Assert.Equal("5役", T(f, "TextBox3"))
@@ -152,7 +152,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J7_ManualFuMode()
+    Public Sub ManualFuMode()
         Using f = Open()
             Dim manual = DirectCast(f.Controls.Find("CheckBox2", True)(0), CheckBox)
             manual.Checked = True
@@ -178,7 +178,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J8_HintPicturesShowOnHoverAndHideOnLeave()
+    Public Sub HintPicturesShowOnHoverAndHideOnLeave()
         Using f = Open()
             For Each c In {"ListBox4:1", "ListBox5:1", "ListBox6:1", "ListBox7:1", "ListBox8:12",
                            "ListBox9:12", "ListBox10:12", "ListBox11:14", "ListBox12:12"}
@@ -200,7 +200,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J9_HidePicturesCoversHintArea()
+    Public Sub HidePicturesCoversHintArea()
         Using f = Open()
             Dim hide = DirectCast(f.Controls.Find("CheckBox1", True)(0), CheckBox)
             Dim cover = f.Controls.Find("PictureBox5", True)(0)
@@ -213,7 +213,7 @@ Public Class 得点計算君Tests
     End Sub
 
     <Fact>
-    Public Sub J10_ClearRestoresDefaults()
+    Public Sub ClearRestoresDefaults()
         Using f = Open()
             L(f, "ListBox1").SelectedIndex = 0
             L(f, "ListBox2").SelectedIndex = 1
