@@ -676,7 +676,6 @@ Public Class 得点計算君
                 ' Han choice index 0 ("1") reads column 3, so "13以上" at index 12 reads column 15.
                 ' A matched row needs at least 16 fields.
                 TextBox4.Text = fileds(ListBox14.SelectedIndex + 3)
-                sr2.Close()
                 Exit While
             End If
             line = sr2.ReadLine()
