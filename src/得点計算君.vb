@@ -735,18 +735,11 @@ Public Class 得点計算君
             For Each ctrl As Control In Me.GroupBox6.Controls
                 ctrl.Enabled = True
             Next
-            ListBox3.Items.Clear()
-            ListBox3.Items.Add("門前ロン(鳴いていない) +10符")
-            ListBox3.Items.Add("ツモ +2符")
-            ListBox3.Items.Add("ロン（鳴いている） +0符")
-            ListBox3.SelectedIndex = 0
-            ' 平和 and 七対子 get their own win-method list back and STEP4/5 disabled again; the han
-            ' chosen stays.
-            If ListBox2.SelectedIndex <> 2 Then
-                Dim han As Integer = ListBox14.SelectedIndex
-                ListBox2_SelectedIndexChanged(ListBox2, EventArgs.Empty)
-                ListBox14.SelectedIndex = han
-            End If
+            ' The hand type chosen in STEP2 refills its own win-method list and sets STEP4/5; the han
+            ' chosen stays, though 七対子 would set it to 2.
+            Dim han As Integer = ListBox14.SelectedIndex
+            ListBox2_SelectedIndexChanged(ListBox2, EventArgs.Empty)
+            ListBox14.SelectedIndex = han
 
         End If
         expression()
